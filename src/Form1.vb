@@ -28,20 +28,20 @@ Public Class Form1
     End Sub
     Dim IsDraggingForm As Boolean
     Dim MousePos As Point
-    Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Form1_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown
         If e.Button = MouseButtons.Left Then
             IsDraggingForm = True
             MousePos = e.Location
         End If
     End Sub
 
-    Private Sub Form1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub Form1_MouseUp(sender As Object, e As MouseEventArgs) Handles Me.MouseUp
         If e.Button = MouseButtons.Left Then
             IsDraggingForm = False
         End If
     End Sub
 
-    Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs)
+    Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If IsDraggingForm Then
             Dim p As Point = New Point(Me.Location + (e.Location - MousePos))
             Me.Location = p
