@@ -49,8 +49,8 @@ Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Only digits reach TextBox1, so the weight is always a whole number of tons with no sign or
-    ''' decimal point.
+    ''' Only digits can be typed into TextBox1, and Calculate refuses pasted text that is not all
+    ''' digits, so the weight is always a whole number of tons with no sign or decimal point.
     ''' </summary>
     Private Sub CAltitude_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         If Char.IsDigit(e.KeyChar) = False Then e.Handled = True
@@ -64,19 +64,23 @@ Public Class Form1
 
     'Well, just follow me and you'll understand. I won't offer an explaination!
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Order matters here: the empty check must come first, because the comparisons below
-        ' convert the text to a number and an empty string cannot be converted. Weights of 80 tons
+        ' Speeds from an earlier calculation must not stay beside a weight that is refused.
+        TextBox2.Text = ""
+        TextBox3.Text = ""
+        TextBox4.Text = ""
+        ' Order matters here: the empty or non-digit check must come first, because the comparisons
+        ' below convert the text to a number and such text cannot be converted. Weights of 80 tons
         ' and up are rejected before any flap branch runs.
-        If TextBox1.Text = "" Then
+        If TextBox1.Text = "" Or TextBox1.Text Like "*[!0-9]*" Then
             MsgBox("You must enter your Takeoff weight!")
         ElseIf TextBox1.Text >= 80 Then
             MsgBox("The weight you entered exceeds the 737-700/800's MTOW (79 Tons)")
         Else
             '------------------------------Payload------------------------------------------
-            If ComboBox1.Text = "flaps" Then
+            If Not IsNumeric(ComboBox1.Text) Then
                 ' "flaps" is the ComboBox text set in the designer, so this catches the case where
-                ' nothing was picked. It has to be tested before the numeric branches, since the
-                ' word cannot be converted to a number.
+                ' nothing was picked, and a flap box that was cleared or typed over. It has to be
+                ' tested before the numeric branches, since such text cannot be converted to a number.
                 MsgBox("You must select a takeoff flap setting!")
                 '------------Flaps 1-----------
             ElseIf ComboBox1.Text = 1 Then
@@ -210,9 +214,9 @@ Public Class Form1
                 End If
                 '--------------Flaps 10---------------------
             ElseIf ComboBox1.Text = 10 Then
-                ' Flaps 10 allows at most 68 tons, and heavier weights get a warning instead of a
+                ' Flaps 10 allows at most 64 tons, and heavier weights get a warning instead of a
                 ' table row.
-                If TextBox1.Text > 68 Then
+                If TextBox1.Text > 64 Then
                     MsgBox("You must select a lower flap setting for this weight")
                 End If
                 If TextBox1.Text <= 64 Then
@@ -357,12 +361,12 @@ Public Class Form1
     ''' V2) and copies only that box's text.
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        My.Computer.Clipboard.SetText(TextBox2.Text)
+        If TextBox2.Text <> "" Then My.Computer.Clipboard.SetText(TextBox2.Text)
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        My.Computer.Clipboard.SetText(TextBox3.Text)
+        If TextBox3.Text <> "" Then My.Computer.Clipboard.SetText(TextBox3.Text)
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        My.Computer.Clipboard.SetText(TextBox4.Text)
+        If TextBox4.Text <> "" Then My.Computer.Clipboard.SetText(TextBox4.Text)
     End Sub
 End Class

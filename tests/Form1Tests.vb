@@ -41,7 +41,8 @@ Public Class Form1Tests
     <InlineData("", "1", "You must enter your Takeoff weight!")>
     <InlineData("80", "1", "The weight you entered exceeds the 737-700/800's MTOW (79 Tons)")>
     <InlineData("50", "flaps", "You must select a takeoff flap setting!")>
-    <InlineData("69", "10", "You must select a lower flap setting for this weight")>
+    <InlineData("50", "", "You must select a takeoff flap setting!")>
+    <InlineData("65", "10", "You must select a lower flap setting for this weight")>
     <InlineData("61", "15", "You must select a lower flap setting for this weight")>
     <InlineData("57", "25", "You must select a lower flap setting for this weight")>
     Public Sub CalculateRefusesWhatItCannotLookUp(weight As String, flaps As String, expected As String)
@@ -71,6 +72,7 @@ Public Class Form1Tests
     <InlineData("Button4", "135")>
     Public Sub CopyPutsItsSpeedOnTheClipboard(button As String, speed As String)
         Using form = Open()
+            CType(form.Controls(button), Button).PerformClick()
             form.Controls("TextBox1").Text = "60"
             form.Controls("ComboBox1").Text = "5"
             CType(form.Controls("Button1"), Button).PerformClick()
