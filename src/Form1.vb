@@ -52,7 +52,7 @@ Public Class Form1
     ''' Only digits can be typed into TextBox1, and Calculate refuses pasted text that is not all
     ''' digits, so the weight is always a whole number of tons with no sign or decimal point.
     ''' </summary>
-    Private Sub CAltitude_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
+    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         If Char.IsDigit(e.KeyChar) = False Then e.Handled = True
 
         ' This test must stay after the digit test. Backspace is not a digit, so the line above
