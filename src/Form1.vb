@@ -57,7 +57,7 @@ Public Class Form1
 
         ' This test must stay after the digit test. Backspace is not a digit, so the line above
         ' suppresses it and this line lets it through again.
-        If e.KeyChar = Chr(8) Then
+        If e.KeyChar = ControlChars.Back Then
             e.Handled = False
         End If
     End Sub
