@@ -43,9 +43,7 @@ Public Class Form1
 
     Private Sub Form1_MouseMove(sender As Object, e As MouseEventArgs) Handles Me.MouseMove
         If IsDraggingForm Then
-            Dim p As Point = New Point(Me.Location + (e.Location - MousePos))
-            Me.Location = p
-            p = Nothing
+            Me.Location = Me.Location + (e.Location - MousePos)
         End If
     End Sub
     ''' <summary>
